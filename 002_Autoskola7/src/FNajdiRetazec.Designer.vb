@@ -1,0 +1,80 @@
+Partial Class FNajdiRetazec
+    Inherits System.Windows.Forms.Form
+    
+    '''<summary>
+    '''Clean up any resources being used.
+    '''</summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If components IsNot Nothing Then
+                components.Dispose
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    
+    Private components As System.ComponentModel.IContainer
+    
+    Private textBox1 As System.Windows.Forms.TextBox
+    Private button1 As System.Windows.Forms.Button
+    Private listBox1 As System.Windows.Forms.ListBox
+    
+    '''<summary>
+    '''This method is required for Windows Forms designer support.
+    '''Do not change the method contents inside the source code editor. The Forms designer might
+    '''not be able to load this method if it was changed manually.
+    '''</summary>
+    Private Sub InitializeComponent()
+    	Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FNajdiRetazec))
+    	Me.textBox1 = New System.Windows.Forms.TextBox()
+    	Me.button1 = New System.Windows.Forms.Button()
+    	Me.listBox1 = New System.Windows.Forms.ListBox()
+    	Me.SuspendLayout
+    	'
+    	'textBox1
+    	'
+    	Me.textBox1.Location = New System.Drawing.Point(12, 12)
+    	Me.textBox1.Name = "textBox1"
+    	Me.textBox1.Size = New System.Drawing.Size(254, 20)
+    	Me.textBox1.TabIndex = 0
+    	'
+    	'button1
+    	'
+    	Me.button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238,Byte))
+    	Me.button1.Location = New System.Drawing.Point(272, 10)
+    	Me.button1.Name = "button1"
+    	Me.button1.Size = New System.Drawing.Size(100, 23)
+    	Me.button1.TabIndex = 1
+    	Me.button1.Text = "Find"
+    	Me.button1.UseVisualStyleBackColor = true
+    	AddHandler Me.button1.Click, AddressOf Me.Button1Click
+    	'
+    	'listBox1
+    	'
+    	Me.listBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238,Byte))
+    	Me.listBox1.FormattingEnabled = true
+    	Me.listBox1.ItemHeight = 16
+    	Me.listBox1.Location = New System.Drawing.Point(12, 44)
+    	Me.listBox1.Name = "listBox1"
+    	Me.listBox1.Size = New System.Drawing.Size(360, 212)
+    	Me.listBox1.TabIndex = 2
+    	AddHandler Me.listBox1.MouseDoubleClick, AddressOf Me.ListBox1MouseDoubleClick
+    	'
+    	'FNajdiRetazec
+    	'
+    	Me.AcceptButton = Me.button1
+    	Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
+    	Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    	Me.ClientSize = New System.Drawing.Size(384, 261)
+    	Me.Controls.Add(Me.listBox1)
+    	Me.Controls.Add(Me.button1)
+    	Me.Controls.Add(Me.textBox1)
+    	Me.Icon = CType(resources.GetObject("$this.Icon"),System.Drawing.Icon)
+    	Me.MaximizeBox = false
+    	Me.Name = "FNajdiRetazec"
+    	Me.Text = "Find string"
+    	AddHandler FormClosed, AddressOf Me.FNajdiRetazecFormClosed
+    	Me.ResumeLayout(false)
+    	Me.PerformLayout
+    End Sub
+End Class
