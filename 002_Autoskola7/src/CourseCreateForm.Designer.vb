@@ -70,6 +70,7 @@ Partial Class CourseCreateForm
     	Me.pictureBox1.Name = "pictureBox1"
     	Me.pictureBox1.Size = New System.Drawing.Size(765, 302)
     	Me.pictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+    	Me.pictureBox1.WaitOnLoad = true
     	Me.pictureBox1.TabIndex = 0
     	Me.pictureBox1.TabStop = false
     	'

@@ -160,6 +160,7 @@ Partial Class FNahTest
 		Me.pictureBox2.Name = "pictureBox2"
 		Me.pictureBox2.Size = New System.Drawing.Size(738, 314)
 		Me.pictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.pictureBox2.WaitOnLoad = true
 		Me.pictureBox2.TabIndex = 0
 		Me.pictureBox2.TabStop = false
 		'

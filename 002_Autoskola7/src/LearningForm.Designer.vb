@@ -52,6 +52,7 @@ Partial Class LearningForm
 		Me.pictureBox1.Name = "pictureBox1"
 		Me.pictureBox1.Size = New System.Drawing.Size(742, 365)
 		Me.pictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.pictureBox1.WaitOnLoad = true
 		Me.pictureBox1.TabIndex = 0
 		Me.pictureBox1.TabStop = false
 		'
