@@ -951,8 +951,9 @@ Public Partial Class FNahTest
 	
 	Sub Label3Click(sender As Object, e As EventArgs)
 	Dim url As String = "http://www.roadquiz.example"
-	' Process.Start with a web address opens the system's default browser.
-	Process.Start(url)
+	' Opens the address in the system's default browser.
+	Dim m1 As New Module1
+	m1.otvorWebStranku(url)
 	End Sub
 	
 	Sub Button1Click(sender As Object, e As EventArgs)

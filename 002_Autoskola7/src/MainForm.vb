@@ -89,7 +89,8 @@ Public Partial Class MainForm
     End Sub
     
     Sub PošliReakciuToolStripMenuItemClick(sender As Object, e As EventArgs)
-        System.Diagnostics.Process.Start("http://miniaplikace.blueboard.cz/kniha/YOUR_GUESTBOOK_ID")
+        Dim moj As New Module1
+        moj.otvorWebStranku("http://miniaplikace.blueboard.cz/kniha/YOUR_GUESTBOOK_ID")
     End Sub
     
     Sub KtoJeAktuálnePrihlásenýToolStripMenuItemClick(sender As Object, e As EventArgs)

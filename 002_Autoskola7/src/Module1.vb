@@ -430,6 +430,15 @@ Public Class Module1
         End Try
     End Function
 
+    Public Function otvorWebStranku(url As String)
+        ' Mono's Process.Start does not hand a web address on to xdg-open, so there it is called directly.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", url)
+        Else
+            Process.Start(url)
+        End If
+    End Function
+
     Public Function linky()
 
 
