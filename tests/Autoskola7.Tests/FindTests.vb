@@ -4,16 +4,17 @@ Public Class FindTests
     Sub FindListsEveryHitAndOpensOneWithItsAnswer()
         Click(Start(), "Log in", "Find string")
         Dim f = Opened(Of FNajdiRetazec)()
-        Ctl(f, "textBox1").Text = "Crossing 2[56]"
+        Ctl(f, "textBox1").Text = "Crossing 27|First aid 27"
         Press(f, "button1")
         Dim list = CType(Ctl(f, "listBox1"), ListBox)
-        Assert.Equal(70, list.Items.Count)
-        Assert.Equal({"t1o25", "t1o26", "t2o25"}, list.Items.Cast(Of String).Take(3))
+        Assert.Equal(36, list.Items.Count)
+        Assert.Equal({"t1o27", "t2o27", "t3o27"}, list.Items.Cast(Of String).Take(3))
+        Assert.Equal("t36o27", list.Items(35))
         list.SelectedIndex = 2
         f.ListBox1MouseDoubleClick(list, Nothing)
         Dim hit = Opened(Of LearningForm)()
-        Assert.Equal("Searching for the word: Crossing 2[56]", hit.Text)
-        Assert.Equal("Crossing 25, test 2: A) yes B) no C) maybe Answer: A)", Ctl(hit, "richTextBox1").Text)
+        Assert.Equal("Searching for the word: Crossing 27|First aid 27", hit.Text)
+        Assert.Equal("Crossing 27, test 3: A) yes B) no C) maybe Answer: A)", Ctl(hit, "richTextBox1").Text)
     End Sub
 
     <Fact>

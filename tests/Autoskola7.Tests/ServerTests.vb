@@ -134,7 +134,9 @@ Public Class ServerTests
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & CType(silent.LocalEndpoint, IPEndPoint).Port)
         Try
             Click(Start(), "About program", "Update to the newest version from the internet")
-            Dim request = New StreamReader(silent.AcceptTcpClient().GetStream()).ReadLine()
+            Dim accepted = silent.AcceptTcpClientAsync()
+            Assert.True(accepted.Wait(20000))
+            Dim request = New StreamReader(accepted.Result.GetStream()).ReadLine()
             Assert.Equal("GET http://updates.example/rserver.txt HTTP/1.1", request)
             Dim updater = Running(Path.Combine(Here, "aktualizujautoskola.exe") & ControlChars.NullChar & "none")
             Assert.NotEmpty(updater)
