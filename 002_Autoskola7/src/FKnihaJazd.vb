@@ -4,14 +4,19 @@ Public Partial Class FKnihaJazd
         ' The Me.InitializeComponent call is required for Windows Forms designer support.
         Try
             Me.InitializeComponent()
-            Dim moj As New Module1()
-            Dim cesta As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/kj" & moj.readKtojeprihl() & ".txt"
-            If System.IO.File.Exists(cesta) Then
-                Me.textBox1.Text = My.Computer.FileSystem.ReadAllText(cesta)
-            End If
+            ukazKnihu()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+    
+    ' Shows the saved book; new entries are typed in textBox2 and added to it.
+    Sub ukazKnihu()
+        Dim moj As New Module1()
+        Dim cesta As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/kj" & moj.readKtojeprihl() & ".txt"
+        If System.IO.File.Exists(cesta) Then
+            Me.textBox1.Text = My.Computer.FileSystem.ReadAllText(cesta)
+        End If
     End Sub
     
     Sub FKnihaJazdFormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
@@ -21,7 +26,9 @@ Public Partial Class FKnihaJazd
     Sub Button1Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Dim moj As New Module1()
-            moj.ulozKnihuJazd(moj.readKtojeprihl(), Me.textBox1.Text)
+            moj.ulozKnihuJazd(moj.readKtojeprihl(), Me.textBox2.Text)
+            Me.textBox2.Text = ""
+            ukazKnihu()
             moj.showMessage("I saved the drives' book.")
         Catch ex As Exception
             MsgBox(ex.Message)

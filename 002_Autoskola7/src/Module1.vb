@@ -501,7 +501,7 @@ Public Class Module1
             If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/kj" & ktojeprihl & ".txt") Then
                 zaznamy = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/kj" & ktojeprihl & ".txt")
             End If
-            zaznamy = pridalText.Trim()
+            zaznamy = (zaznamy & vbCrLf & pridalText.Trim()).Trim()
             Dim cesta As String
             cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kj" & ktojeprihl & ".txt")
             My.Computer.FileSystem.WriteAllText(cesta, "", False)

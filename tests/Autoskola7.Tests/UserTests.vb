@@ -78,12 +78,19 @@ Public Class UserTests
         Click(m, "Course", "Drives' book")
         Dim f = Opened(Of FKnihaJazd)()
         Assert.Equal("", Ctl(f, "textBox1").Text)
-        Ctl(f, "textBox1").Text = "1.3. Bratislava 40 km"
+        Ctl(f, "textBox2").Text = "1.3. Bratislava 40 km"
         Assert.Contains("saved", Press(f, "button1")(0))
         f.Close()
         Assert.Equal(0, MainForm.okno)
         Click(m, "Course", "Drives' book")
-        Assert.Equal("1.3. Bratislava 40 km", Ctl(Opened(Of FKnihaJazd)(), "textBox1").Text)
+        f = Opened(Of FKnihaJazd)()
+        Assert.Equal("1.3. Bratislava 40 km", Ctl(f, "textBox1").Text)
+        ' A new entry is added to the book: the earlier ones stay.
+        Ctl(f, "textBox2").Text = "2.3. Trnava 25 km"
+        Press(f, "button1")
+        Dim both = "1.3. Bratislava 40 km" & vbCrLf & "2.3. Trnava 25 km"
+        Assert.Equal(both, File.ReadAllText(Doc("kjkniha.txt")))
+        Assert.Equal(both, Ctl(f, "textBox1").Text)
     End Sub
 
     <Fact>
