@@ -106,9 +106,11 @@ Public Class Module1
     End Function
 
     Public Function readRemote(addr As String) As String
-        Dim wc As New WebClient
-        Dim sr As New StreamReader(wc.OpenRead(addr))
-        Return sr.ReadToEnd()
+        Using wc As New WebClient
+            Using sr As New StreamReader(wc.OpenRead(addr))
+                Return sr.ReadToEnd()
+            End Using
+        End Using
 
     End Function
     Public Function GenRandomInt(ByVal min As Integer, ByVal max As Integer) As Integer
@@ -163,19 +165,17 @@ Public Class Module1
             ' nastavime velkost dat, ktore sa budu posielat
             request.ContentLength = byteArray.Length
             ' do stream nahande zadane byte[] pole(POST data). Toto je POST
-            Dim dataStream As Stream = request.GetRequestStream()
-            dataStream.Write(byteArray, 0, byteArray.Length)
-            dataStream.Close()
+            Using dataStream As Stream = request.GetRequestStream()
+                dataStream.Write(byteArray, 0, byteArray.Length)
+            End Using
             ' Sem je odpoved zavolana vratenym textom
-            Dim response As WebResponse = request.GetResponse()
-            dataStream = response.GetResponseStream()
-            ' Otvrime poskytnuty stream
-            Dim readStream As New StreamReader(dataStream)
-            Dim ResponseFromServer As String = readStream.ReadToEnd()
-            Console.WriteLine(ResponseFromServer)
-            readStream.Close()
-            dataStream.Close()
-            response.Close()
+            Using response As WebResponse = request.GetResponse()
+                ' Otvrime poskytnuty stream
+                Using readStream As New StreamReader(response.GetResponseStream())
+                    Dim ResponseFromServer As String = readStream.ReadToEnd()
+                    Console.WriteLine(ResponseFromServer)
+                End Using
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

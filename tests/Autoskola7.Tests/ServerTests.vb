@@ -54,7 +54,6 @@ Public Class ServerTests
 
     <Fact>
     Sub StartReportsTheNewerVersionOrThatTheServerIsDown()
-        ' Each case has a server of its own: MainFormLoad leaves its connections open.
         Dim port As Integer
         Dim stubs As New List(Of Process)
         Dim saved = WebRequest.DefaultWebProxy
