@@ -40,19 +40,21 @@ Public Partial Class CourseListForm
     End Sub
     
     Sub Button1Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' SelectedItem is an Object, so Trim is resolved by late binding.
-        If (listBox1.SelectedItem.Trim() = "") Then
+        ' Convert.ToString gives "" when no item is selected (the list could not be read).
+        If (Convert.ToString(listBox1.SelectedItem).Trim() = "") Then
             MsgBox("There are no courses to run. First you must create some courses.")
         End If
         
-        If (listBox1.SelectedItem.Trim() <> "") Then
+        If (Convert.ToString(listBox1.SelectedItem).Trim() <> "") Then
             _selectedCourse = listBox1.SelectedItem
-            ' Built on every call but shown only when _windowOpenState is 0.
+            ' Built on every call but shown only when _windowOpenState is 0, else disposed.
             Dim fo As Form = New LearningForm("vybranykurz")
             
             If (_windowOpenState = 0) Then
                 fo.Show()
                 _windowOpenState = 1
+            Else
+                fo.Dispose()
             End If
         End If
     End Sub
@@ -91,17 +93,19 @@ Public Partial Class CourseListForm
     End Sub
     
     Sub ListBox1MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If (listBox1.SelectedItem.Trim() = "") Then
+        If (Convert.ToString(listBox1.SelectedItem).Trim() = "") Then
             MsgBox("There are no courses to run. First you must create some courses.")
         End If
         
-        If (listBox1.SelectedItem.Trim() <> "") Then
+        If (Convert.ToString(listBox1.SelectedItem).Trim() <> "") Then
             _selectedCourse = listBox1.SelectedItem
             Dim fo As Form = New LearningForm("vybranykurz")
             
             If (_windowOpenState = 0) Then
                 fo.Show()
                 _windowOpenState = 1
+            Else
+                fo.Dispose()
             End If
         End If
     End Sub
