@@ -23,7 +23,7 @@ Module Program
 
 
             System.Console.WriteLine("Downloading the file ""{0}"" z ""{1}"" ......." + ControlChars.Cr + ControlChars.Cr, subor, url)
-            objWeb.DownloadFile(url, subor)
+            objWeb.DownloadFile(url, My.Application.Info.DirectoryPath + "/" + subor)
             ' Po uložení súboru vypíše že stiahnutie bolo úspešné
             System.Console.WriteLine("Successfully downloaded file ""{0}"" z ""{1}""", subor, url)
             System.Console.WriteLine("" + ControlChars.Cr + "Downloaded file saved in this directory:" + ControlChars.Cr + ControlChars.Tab + My.Application.Info.DirectoryPath)
@@ -50,11 +50,13 @@ Module Program
     End Sub
 
     Function readRemote(ByVal addr As String)
-        Dim client As New WebClient()
+        Using client As New WebClient()
 
-        Dim reader As New StreamReader(client.OpenRead(addr))
+            Using reader As New StreamReader(client.OpenRead(addr))
 
-        Return reader.ReadToEnd()
+                Return reader.ReadToEnd()
+            End Using
+        End Using
     End Function
 
 End Module
