@@ -3,8 +3,8 @@ Public Class LearningForm
     ''' These are Shared, so they outlive the form. They start the next window where this one
     ''' stopped unless FVyukaFormClosed resets them.
     ''' </summary>
+    Public Shared _testNumber As Integer = 1
     Public Shared _questionNumber As Integer = 1
-    Public Shared _categoryNumber As Integer = 1
     Public Shared _selectionIndex As Integer = 0
     ''' <summary>
     ''' Holds the mode string from the constructor. The button handlers compare it against the same
@@ -38,7 +38,7 @@ Public Class LearningForm
             Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(ot, te).ToString.ToUpper + ")"
         End If
         If ot > 15 Then
-            ' For example, question 7 in category 18 loads data/znackyobr/t7o18.jpg.
+            ' For example, question 18 of test 7 loads data/znackyobr/t7o18.jpg.
             pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & te & "o" & ot & ".jpg"
             pictureBox1.Load()
             Me.richTextBox1.Text = odp.citajOt(ot, te)
@@ -46,7 +46,7 @@ Public Class LearningForm
         End If
     End Sub
     ''' <summary>
-    ''' Each mode string picks the category range and how the first question is chosen. A string
+    ''' Each mode string picks the question range and how the first test is chosen. A string
     ''' that matches no mode leaves the form blank.
     ''' </summary>
     Public Sub New(ByVal sposob As String)
@@ -58,113 +58,113 @@ Public Class LearningForm
                 Dim databaza() As String = str3.Trim.Split(" ")
                 Dim databaza3 As ArrayList = odp.vratTEOT(databaza, "te")
                 Dim databaza4 As ArrayList = odp.vratTEOT(databaza, "ot")
-                _questionNumber = databaza3.Item(0)
-                _categoryNumber = databaza4.Item(0)
+                _testNumber = databaza3.Item(0)
+                _questionNumber = databaza4.Item(0)
                 ' The two tests split on 15/16 and never both hold, so exactly one branch runs for
-                ' any category.
-                If (_categoryNumber < 16) Then
+                ' any question.
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
-                If (_categoryNumber > 15) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                If (_questionNumber > 15) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
-            ' _categoryNumber is not set here. The current shared value is used, and nothing is
+            ' _questionNumber is not set here. The current shared value is used, and nothing is
             ' shown if it is 16 or more.
             If sposob = "zakonypostupne" Then
-                If (_categoryNumber < 16) Then
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "zakonynahodne" Then
-                ' The question number comes from GenRandomInt with the range 1 to 35. The category
+                ' The test number comes from GenRandomInt with the range 1 to 35. The question
                 ' is left at its shared value.
-                _questionNumber = odp.GenRandomInt(1, 35)
-                If (_categoryNumber < 16) Then
+                _testNumber = odp.GenRandomInt(1, 35)
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "zakonynevedel" Then
-                ' The question number comes from zistiNajpocetnejsi, run on the comma-split string
+                ' The test number comes from zistiNajpocetnejsi, run on the comma-split string
                 ' from citajNevedel.
-                _questionNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
-                If (_categoryNumber < 16) Then
+                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackypostupne" Then
-                ' Sign modes always start at category 16, the first sign category.
-                _categoryNumber = 16
-                If (_categoryNumber > 15) And (_categoryNumber < 24) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                ' Sign modes always start at question 16, the first sign question.
+                _questionNumber = 16
+                If (_questionNumber > 15) And (_questionNumber < 24) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackynahodne" Then
-                _categoryNumber = 16
-                _questionNumber = odp.GenRandomInt(1, 35)
-                If (_categoryNumber > 15) And (_categoryNumber < 24) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                _questionNumber = 16
+                _testNumber = odp.GenRandomInt(1, 35)
+                If (_questionNumber > 15) And (_questionNumber < 24) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackynevedel" Then
-                _categoryNumber = 16
-                _questionNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
-                If (_categoryNumber > 15) And (_categoryNumber < 24) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                _questionNumber = 16
+                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                If (_questionNumber > 15) And (_questionNumber < 24) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkynevedel" Then
-                ' Intersection modes always start at category 24.
-                _categoryNumber = 24
-                _questionNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
-                If (_categoryNumber > 23) And (_categoryNumber < 28) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                ' Intersection modes always start at question 24.
+                _questionNumber = 24
+                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                If (_questionNumber > 23) And (_questionNumber < 28) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkynahodne" Then
-                _categoryNumber = 24
-                _questionNumber = odp.GenRandomInt(1, 35)
-                If (_categoryNumber > 23) And (_categoryNumber < 28) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                _questionNumber = 24
+                _testNumber = odp.GenRandomInt(1, 35)
+                If (_questionNumber > 23) And (_questionNumber < 28) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkypostupne" Then
-                _categoryNumber = 24
-                If (_categoryNumber > 23) And (_categoryNumber < 28) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                _questionNumber = 24
+                If (_questionNumber > 23) And (_questionNumber < 28) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
         Catch Ex As Exception
@@ -177,24 +177,24 @@ Public Class LearningForm
     Sub FVyukaLoad(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
     ''' <summary>
-    ''' This resets the shared position and course index so the next window starts at question 1,
-    ''' category 1. It also sets MainForm.okno and CourseListForm._windowOpenState back to 0.
+    ''' This resets the shared position and course index so the next window starts at test 1,
+    ''' question 1. It also sets MainForm.okno and CourseListForm._windowOpenState back to 0.
     ''' </summary>
     Sub FVyukaFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         MainForm.okno = 0
         CourseListForm._windowOpenState = 0
         _selectionIndex = 0
+        _testNumber = 1
         _questionNumber = 1
-        _categoryNumber = 1
     End Sub
     ''' <summary>
     ''' Moves to the next question in the current mode.
     ''' </summary>
     Sub Button2Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' The category moves before the mode is checked, so questions are walked category by
-            ' category. In course mode this value is overwritten from the course list below.
-            _categoryNumber = _categoryNumber + 1
+            ' The question moves before the mode is checked, so each test is walked question by
+            ' question. In course mode this value is overwritten from the course list below.
+            _questionNumber = _questionNumber + 1
             If sposobg = "vybranykurz" Then
                 ' The course list is read and split again on every click, and the entries are
                 ' matched by position.
@@ -207,70 +207,70 @@ Public Class LearningForm
                 If _selectionIndex = databaza3.Count Then
                     _selectionIndex = 0
                 End If
-                _questionNumber = databaza3.Item(_selectionIndex)
-                _categoryNumber = databaza4.Item(_selectionIndex)
+                _testNumber = databaza3.Item(_selectionIndex)
+                _questionNumber = databaza4.Item(_selectionIndex)
                 ' Below 16 there is no sign picture. From 16 up, the file name is built as
-                ' t<question>o<category>.jpg.
-                If (_categoryNumber < 16) Then
+                ' t<test>o<question>.jpg.
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
-                If (_categoryNumber > 15) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                If (_questionNumber > 15) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
 
             If (sposobg = "zakonypostupne" Or sposobg = "zakonynahodne" Or sposobg = "zakonynevedel") Then
-                ' Past the last law category, go back to category 1 and the next question. For
-                ' example, category 15 with question 3 becomes category 1 with question 4.
-                If _categoryNumber = 16 Then
-                    _categoryNumber = 1
-                    _questionNumber = _questionNumber + 1
-                End If
-                ' Questions wrap from 35 back to 1.
-                If _questionNumber = 36 Then
+                ' Past the last law question, go back to question 1 of the next test. For
+                ' example, question 15 of test 3 becomes question 1 of test 4.
+                If _questionNumber = 16 Then
                     _questionNumber = 1
+                    _testNumber = _testNumber + 1
+                End If
+                ' Tests wrap from 35 back to 1.
+                If _testNumber = 36 Then
+                    _testNumber = 1
                 End If
                 ' The picture is never reloaded here. The no-picture image loaded by the
                 ' constructor stays in place.
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "znackypostupne" Or sposobg = "znackynahodne" Or sposobg = "znackynevedel") Then
-                ' Sign categories run from 16 to 23. At 24, go back to 16 and the next question.
-                If _categoryNumber = 24 Then
-                    _categoryNumber = 16
-                    _questionNumber = _questionNumber + 1
+                ' Sign questions run from 16 to 23. At 24, go back to 16 of the next test.
+                If _questionNumber = 24 Then
+                    _questionNumber = 16
+                    _testNumber = _testNumber + 1
                 End If
-                If _questionNumber = 36 Then
-                    _questionNumber = 1
+                If _testNumber = 36 Then
+                    _testNumber = 1
                 End If
-                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 ' PictureBox.Load throws when the file is missing. The text lines below are then
                 ' skipped, but the counters have already moved.
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "krizovatkypostupne" Or sposobg = "krizovatkynahodne" Or sposobg = "krizovatkynevedel") Then
-                ' Intersection categories run from 24 to 27. At 28, go back to 24 and the next
-                ' question.
-                If _categoryNumber = 28 Then
-                    _categoryNumber = 24
-                    _questionNumber = _questionNumber + 1
+                ' Intersection questions run from 24 to 27. At 28, go back to 24 of the next
+                ' test.
+                If _questionNumber = 28 Then
+                    _questionNumber = 24
+                    _testNumber = _testNumber + 1
                 End If
-                If _questionNumber = 36 Then
-                    _questionNumber = 1
+                If _testNumber = 36 Then
+                    _testNumber = 1
                 End If
-                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
 
         Catch Ex As Exception
@@ -282,9 +282,9 @@ Public Class LearningForm
     ''' </summary>
     Sub Button1Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' The category moves before the mode is checked. In course mode this value is
+            ' The question moves before the mode is checked. In course mode this value is
             ' overwritten from the course list below.
-            _categoryNumber = _categoryNumber - 1
+            _questionNumber = _questionNumber - 1
             If sposobg = "vybranykurz" Then
                 Dim str3 As String = odp.citajKurz(CourseListForm._selectedCourse)
                 Dim databaza() As String = str3.Trim.Split(" ")
@@ -295,62 +295,62 @@ Public Class LearningForm
                 If _selectionIndex = -1 Then
                     _selectionIndex = databaza3.Count - 1
                 End If
-                _questionNumber = databaza3.Item(_selectionIndex)
-                _categoryNumber = databaza4.Item(_selectionIndex)
-                If (_categoryNumber < 16) Then
+                _testNumber = databaza3.Item(_selectionIndex)
+                _questionNumber = databaza4.Item(_selectionIndex)
+                If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
-                If (_categoryNumber > 15) Then
-                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                If (_questionNumber > 15) Then
+                    pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
 
             If (sposobg = "zakonypostupne" Or sposobg = "zakonynahodne" Or sposobg = "zakonynevedel") Then
-                ' Below category 1, go to category 15 of the previous question. Question 0 then
+                ' Below question 1, go to question 15 of the previous test. Test 0 then
                 ' wraps to 35.
-                If _categoryNumber = 0 Then
-                    _categoryNumber = 15
-                    _questionNumber = _questionNumber - 1
-                End If
                 If _questionNumber = 0 Then
-                    _questionNumber = 35
+                    _questionNumber = 15
+                    _testNumber = _testNumber - 1
                 End If
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                If _testNumber = 0 Then
+                    _testNumber = 35
+                End If
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "znackypostupne" Or sposobg = "znackynahodne" Or sposobg = "znackynevedel") Then
-                ' Below 16, go to category 23 of the previous question.
-                If _categoryNumber = 15 Then
-                    _categoryNumber = 23
-                    _questionNumber = _questionNumber - 1
+                ' Below 16, go to question 23 of the previous test.
+                If _questionNumber = 15 Then
+                    _questionNumber = 23
+                    _testNumber = _testNumber - 1
                 End If
-                If _questionNumber = 0 Then
-                    _questionNumber = 35
+                If _testNumber = 0 Then
+                    _testNumber = 35
                 End If
-                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "krizovatkypostupne" Or sposobg = "krizovatkynahodne" Or sposobg = "krizovatkynevedel") Then
-                ' Below 24, go to category 27 of the previous question.
-                If _categoryNumber = 23 Then
-                    _categoryNumber = 27
-                    _questionNumber = _questionNumber - 1
+                ' Below 24, go to question 27 of the previous test.
+                If _questionNumber = 23 Then
+                    _questionNumber = 27
+                    _testNumber = _testNumber - 1
                 End If
-                If _questionNumber = 0 Then
-                    _questionNumber = 35
+                If _testNumber = 0 Then
+                    _testNumber = 35
                 End If
-                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _questionNumber & "o" & _categoryNumber & ".jpg"
+                pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_categoryNumber, _questionNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_categoryNumber, _questionNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
 
         Catch Ex As Exception
