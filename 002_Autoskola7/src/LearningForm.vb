@@ -11,7 +11,7 @@ Public Class LearningForm
     ''' literals.
     ''' </summary>
     Dim sposobg As Object = ""
-    Dim odp As New Autoskola7.Module1
+    Dim moj As New Module1
     ''' <summary>
     ''' This constructor shows a single search hit. The navigation buttons are hidden because there
     ''' is nothing to step through.
@@ -21,28 +21,28 @@ Public Class LearningForm
         Me.Text = "Searching for the word: " + q
         Me.button1.Visible = False
         Me.button2.Visible = False
-        Dim prije(2) As String
-        prije(0) = najdene
+        Dim polozky(2) As String
+        polozky(0) = najdene
         ' Only the first entry of each list returned by vratTEOT is used.
-        Dim databaza As ArrayList = odp.vratTEOT(prije, "te")
-        Dim databazaot As ArrayList = odp.vratTEOT(prije, "ot")
+        Dim testy As ArrayList = moj.vratTEOT(polozky, "te")
+        Dim otazky As ArrayList = moj.vratTEOT(polozky, "ot")
         Dim te As Integer
         Dim ot As Integer
-        te = databaza.Item(0)
-        ot = databazaot.Item(0)
+        te = testy.Item(0)
+        ot = otazky.Item(0)
         If ot < 16 Then
             Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
             pictureBox1.Load()
-            Me.richTextBox1.Text = odp.citajOt(ot, te)
+            Me.richTextBox1.Text = moj.citajOt(ot, te)
             ' The answer letter is upper-cased and followed by ")", so "b" shows as "B)".
-            Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(ot, te).ToString.ToUpper + ")"
+            Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(ot, te).ToString.ToUpper + ")"
         End If
         If ot > 15 Then
             ' For example, question 18 of test 7 loads data/znackyobr/t7o18.jpg.
             pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & te & "o" & ot & ".jpg"
             pictureBox1.Load()
-            Me.richTextBox1.Text = odp.citajOt(ot, te)
-            Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(ot, te).ToString.ToUpper + ")"
+            Me.richTextBox1.Text = moj.citajOt(ot, te)
+            Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(ot, te).ToString.ToUpper + ")"
         End If
     End Sub
     ''' <summary>
@@ -54,25 +54,25 @@ Public Class LearningForm
         Try
             sposobg = sposob
             If sposob = "vybranykurz" Then
-                Dim str3 As String = odp.citajKurz(CourseListForm._selectedCourse)
-                Dim databaza() As String = str3.Trim.Split(" ")
-                Dim databaza3 As ArrayList = odp.vratTEOT(databaza, "te")
-                Dim databaza4 As ArrayList = odp.vratTEOT(databaza, "ot")
-                _testNumber = databaza3.Item(0)
-                _questionNumber = databaza4.Item(0)
+                Dim obsahKurzu As String = moj.citajKurz(CourseListForm._selectedCourse)
+                Dim polozky() As String = obsahKurzu.Trim.Split(" ")
+                Dim testy As ArrayList = moj.vratTEOT(polozky, "te")
+                Dim otazky As ArrayList = moj.vratTEOT(polozky, "ot")
+                _testNumber = testy.Item(0)
+                _questionNumber = otazky.Item(0)
                 ' The two tests split on 15/16 and never both hold, so exactly one branch runs for
                 ' any question.
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
                 If (_questionNumber > 15) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             ' _questionNumber is not set here. The current shared value is used, and nothing is
@@ -81,30 +81,30 @@ Public Class LearningForm
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "zakonynahodne" Then
                 ' The test number comes from GenRandomInt with the range 1 to 35. The question
                 ' is left at its shared value.
-                _testNumber = odp.GenRandomInt(1, 35)
+                _testNumber = moj.GenRandomInt(1, 35)
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "zakonynevedel" Then
                 ' The test number comes from zistiNajpocetnejsi, run on the comma-split string
                 ' from citajNevedel.
-                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                _testNumber = moj.zistiNajpocetnejsi(moj.citajNevedel(moj.readKtojeprihl).Split(","))
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackypostupne" Then
@@ -113,49 +113,49 @@ Public Class LearningForm
                 If (_questionNumber > 15) And (_questionNumber < 24) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackynahodne" Then
                 _questionNumber = 16
-                _testNumber = odp.GenRandomInt(1, 35)
+                _testNumber = moj.GenRandomInt(1, 35)
                 If (_questionNumber > 15) And (_questionNumber < 24) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "znackynevedel" Then
                 _questionNumber = 16
-                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                _testNumber = moj.zistiNajpocetnejsi(moj.citajNevedel(moj.readKtojeprihl).Split(","))
                 If (_questionNumber > 15) And (_questionNumber < 24) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkynevedel" Then
                 ' Intersection modes always start at question 24.
                 _questionNumber = 24
-                _testNumber = odp.zistiNajpocetnejsi(odp.citajNevedel(odp.readKtojeprihl).Split(","))
+                _testNumber = moj.zistiNajpocetnejsi(moj.citajNevedel(moj.readKtojeprihl).Split(","))
                 If (_questionNumber > 23) And (_questionNumber < 28) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkynahodne" Then
                 _questionNumber = 24
-                _testNumber = odp.GenRandomInt(1, 35)
+                _testNumber = moj.GenRandomInt(1, 35)
                 If (_questionNumber > 23) And (_questionNumber < 28) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
             If sposob = "krizovatkypostupne" Then
@@ -163,8 +163,8 @@ Public Class LearningForm
                 If (_questionNumber > 23) And (_questionNumber < 28) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
         Catch Ex As Exception
@@ -198,30 +198,30 @@ Public Class LearningForm
             If sposobg = "vybranykurz" Then
                 ' The course list is read and split again on every click, and the entries are
                 ' matched by position.
-                Dim str3 As String = odp.citajKurz(CourseListForm._selectedCourse)
-                Dim databaza() As String = str3.Trim.Split(" ")
-                Dim databaza3 As ArrayList = odp.vratTEOT(databaza, "te")
-                Dim databaza4 As ArrayList = odp.vratTEOT(databaza, "ot")
+                Dim obsahKurzu As String = moj.citajKurz(CourseListForm._selectedCourse)
+                Dim polozky() As String = obsahKurzu.Trim.Split(" ")
+                Dim testy As ArrayList = moj.vratTEOT(polozky, "te")
+                Dim otazky As ArrayList = moj.vratTEOT(polozky, "ot")
                 _selectionIndex = _selectionIndex + 1
                 ' Wraps forward. With 5 entries, index 4 goes back to 0.
-                If _selectionIndex = databaza3.Count Then
+                If _selectionIndex = testy.Count Then
                     _selectionIndex = 0
                 End If
-                _testNumber = databaza3.Item(_selectionIndex)
-                _questionNumber = databaza4.Item(_selectionIndex)
+                _testNumber = testy.Item(_selectionIndex)
+                _questionNumber = otazky.Item(_selectionIndex)
                 ' Below 16 there is no sign picture. From 16 up, the file name is built as
                 ' t<test>o<question>.jpg.
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
                 If (_questionNumber > 15) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
 
@@ -238,8 +238,8 @@ Public Class LearningForm
                 End If
                 ' The picture is never reloaded here. The no-picture image loaded by the
                 ' constructor stays in place.
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "znackypostupne" Or sposobg = "znackynahodne" Or sposobg = "znackynevedel") Then
                 ' Sign questions run from 16 to 23. At 24, go back to 16 of the next test.
@@ -254,8 +254,8 @@ Public Class LearningForm
                 ' PictureBox.Load throws when the file is missing. The text lines below are then
                 ' skipped, but the counters have already moved.
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "krizovatkypostupne" Or sposobg = "krizovatkynahodne" Or sposobg = "krizovatkynevedel") Then
                 ' Intersection questions run from 24 to 27. At 28, go back to 24 of the next
@@ -269,8 +269,8 @@ Public Class LearningForm
                 End If
                 pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
 
         Catch Ex As Exception
@@ -286,28 +286,28 @@ Public Class LearningForm
             ' overwritten from the course list below.
             _questionNumber = _questionNumber - 1
             If sposobg = "vybranykurz" Then
-                Dim str3 As String = odp.citajKurz(CourseListForm._selectedCourse)
-                Dim databaza() As String = str3.Trim.Split(" ")
-                Dim databaza3 As ArrayList = odp.vratTEOT(databaza, "te")
-                Dim databaza4 As ArrayList = odp.vratTEOT(databaza, "ot")
+                Dim obsahKurzu As String = moj.citajKurz(CourseListForm._selectedCourse)
+                Dim polozky() As String = obsahKurzu.Trim.Split(" ")
+                Dim testy As ArrayList = moj.vratTEOT(polozky, "te")
+                Dim otazky As ArrayList = moj.vratTEOT(polozky, "ot")
                 _selectionIndex = _selectionIndex - 1
                 ' Wraps backward. Index 0 goes to the last entry, Count - 1.
                 If _selectionIndex = -1 Then
-                    _selectionIndex = databaza3.Count - 1
+                    _selectionIndex = testy.Count - 1
                 End If
-                _testNumber = databaza3.Item(_selectionIndex)
-                _questionNumber = databaza4.Item(_selectionIndex)
+                _testNumber = testy.Item(_selectionIndex)
+                _questionNumber = otazky.Item(_selectionIndex)
                 If (_questionNumber < 16) Then
                     Me.pictureBox1.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
                 If (_questionNumber > 15) Then
                     pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                     pictureBox1.Load()
-                    Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                    Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                    Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
                 End If
             End If
 
@@ -321,8 +321,8 @@ Public Class LearningForm
                 If _testNumber = 0 Then
                     _testNumber = 35
                 End If
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "znackypostupne" Or sposobg = "znackynahodne" Or sposobg = "znackynevedel") Then
                 ' Below 16, go to question 23 of the previous test.
@@ -335,8 +335,8 @@ Public Class LearningForm
                 End If
                 pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
             If (sposobg = "krizovatkypostupne" Or sposobg = "krizovatkynahodne" Or sposobg = "krizovatkynevedel") Then
                 ' Below 24, go to question 27 of the previous test.
@@ -349,8 +349,8 @@ Public Class LearningForm
                 End If
                 pictureBox1.ImageLocation = Application.StartupPath & "/data/znackyobr/t" & _testNumber & "o" & _questionNumber & ".jpg"
                 pictureBox1.Load()
-                Me.richTextBox1.Text = odp.citajOt(_questionNumber, _testNumber)
-                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + odp.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
+                Me.richTextBox1.Text = moj.citajOt(_questionNumber, _testNumber)
+                Me.richTextBox1.Text = Me.richTextBox1.Text + " Answer: " + moj.citajOd(_questionNumber, _testNumber).ToString.ToUpper + ")"
             End If
 
         Catch Ex As Exception
