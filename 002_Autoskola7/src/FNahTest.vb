@@ -5,7 +5,7 @@ Public Partial Class FNahTest
 	Public nahTest As Short = 1
 	Public celkBod As Short = 0
 	Public nevedene As String = ""
-	Public moodg As String = ""
+	Public sposobg As String = ""
 	''' <summary>
 	''' Scores one answer click and moves to the next question. Each mode has its own branch with
 	''' its own index range and end value. The answer is scored and the index advanced before the
@@ -14,7 +14,7 @@ Public Partial Class FNahTest
 	Sub vratOdpoved(ByVal klikol As String)
 		' Junction modes run questions 24 to 27 and end at 28, so only the picture branch below
 		' applies to them.
-		If moodg = "krizovatkynevedel" Then
+		If sposobg = "krizovatkynevedel" Then
 		Dim m1t As New Module1
 		' The expected answer is read once, before any block runs. For a given button, the correct
 		' and wrong blocks exclude each other, so only one block fires per click, even though
@@ -130,7 +130,7 @@ Public Partial Class FNahTest
 		End If
 		End If
 		' Same flow as the other junction branch: questions 24 to 27, ending at 28.
-		If moodg = "krizovatkynahodne" Then
+		If sposobg = "krizovatkynahodne" Then
 		Dim m11t As New Module1
 		Dim odp As String = m11t.citajOd(QuestionIndex, nahTest)
 	
@@ -233,7 +233,7 @@ Public Partial Class FNahTest
 			
 		' Sign modes run questions 16 to 23 and end at 24. Every question in this range shows its
 		' picture.
-		If moodg = "znackynevedel" Then
+		If sposobg = "znackynevedel" Then
 			Dim m2t As New Module1
 		Dim odp As String = m2t.citajOd(QuestionIndex, nahTest)
 	
@@ -340,7 +340,7 @@ Public Partial Class FNahTest
 		End If
 		End If
 		' Same flow as the other sign branch: questions 16 to 23, ending at 24.
-		If moodg = "znackynahodne" Then
+		If sposobg = "znackynahodne" Then
 		Dim m3t As New Module1
 		Dim odp As String = m3t.citajOd(QuestionIndex, nahTest)
 	
@@ -442,7 +442,7 @@ Public Partial Class FNahTest
 		End If
 		' Law modes run questions 1 to 15 and end at 16. All of them show nopicture.png, so there
 		' is no picture-file branch.
-		If moodg = "zakonynahodne" Then
+		If sposobg = "zakonynahodne" Then
 		Dim m4t As New Module1
 		Dim odp As String = m4t.citajOd(QuestionIndex, nahTest)
 	
@@ -519,7 +519,7 @@ Public Partial Class FNahTest
 		End If
 		End If
 		' Same flow as the other law branch: questions 1 to 15, ending at 16.
-		If moodg = "zakonynevedel" Then
+		If sposobg = "zakonynevedel" Then
 		Dim m5t As New Module1
 		Dim odp As String = m5t.citajOd(QuestionIndex, nahTest)
 	
@@ -592,9 +592,9 @@ Public Partial Class FNahTest
 		End If
 		End If
 		' Full tests, unknown-answer tests and the health test share this branch. StartUnknownTest
-		' may fall back to StartRandomTest while moodg stays "nevedenetest", and answers still
+		' may fall back to StartRandomTest while sposobg stays "nevedenetest", and answers still
 		' land here.
-		If moodg = "nahtest" Or moodg = "nevedenetest" Or moodg = "zdravotnatest" then
+		If sposobg = "nahtest" Or sposobg = "nevedenetest" Or sposobg = "zdravotnatest" then
 		Dim m6t As New Module1
 		Dim odp As String = m6t.citajOd(QuestionIndex, nahTest)
 	
@@ -701,7 +701,7 @@ Public Partial Class FNahTest
 		End If
 	End Sub
 	''' <summary>
-	''' Designer constructor. moodg stays empty, so no question loads and the answer buttons do
+	''' Designer constructor. sposobg stays empty, so no question loads and the answer buttons do
 	''' nothing.
 	''' </summary>
 	Public Sub New()
@@ -709,44 +709,44 @@ Public Partial Class FNahTest
 		InitializeComponent()
 	End Sub
 	''' <summary>
-	''' mood picks both the starter called here and the branch vratOdpoved uses later. It must be
+	''' sposob picks both the starter called here and the branch vratOdpoved uses later. It must be
 	''' one of the strings tested in both places.
 	''' </summary>
-	Public Sub New(mood As String)
+	Public Sub New(sposob As String)
 		InitializeComponent()
 		' The designer already enables the timer, so these calls leave it running from
 		' construction. ElapsedSeconds starts counting before the first question loads.
 		timer1.Enabled = true
 		timer1.Start()
-		' moodg is set before the starter runs, and it is kept unchanged even if the starter falls
+		' sposobg is set before the starter runs, and it is kept unchanged even if the starter falls
 		' back to another test.
-		moodg = mood
+		sposobg = sposob
 		
-		if mood = "nahtest" Then
+		if sposob = "nahtest" Then
 		StartRandomTest()
 		End If
-		if mood = "nevedenetest" Then
+		if sposob = "nevedenetest" Then
 		StartUnknownTest()
 		End If
-		if mood = "zdravotnatest" Then
+		if sposob = "zdravotnatest" Then
 		StartHealthTest()
 		End If
-		If mood = "zakonynahodne" then
+		If sposob = "zakonynahodne" then
 		ZakonyNahodneT()
 		End If
-		If mood = "znackynahodne" then
+		If sposob = "znackynahodne" then
 		ZnackyNahodneT()
 		End If
-		if mood = "krizovatkynahodne" Then
+		if sposob = "krizovatkynahodne" Then
 		KrizovatkyNahodneT()
 		End If
-		If mood = "zakonynevedel"Then
+		If sposob = "zakonynevedel"Then
 		ZakonyNevedelT()
 		End If
-		If mood = "znackynevedel" then
+		If sposob = "znackynevedel" then
 		ZnackyNevedelT()
 		End If
-		If mood = "krizovatkynevedel" then
+		If sposob = "krizovatkynevedel" then
 		KrizovatkyNevedelT()
 		End If
 	End Sub
@@ -917,14 +917,13 @@ Public Partial Class FNahTest
 		' one empty. Fewer than 28 parts means a random test.
 		If spn.Length < 28 then
 			MsgBox("You have not understood less than 27 questions for one test. Switching to random test.")
-			' moodg stays "nevedenetest", which still routes answers through the full-test branch.
+			' sposobg stays "nevedenetest", which still routes answers through the full-test branch.
 			StartRandomTest()
 		Else
-		 Dim m1t As New Module1
-		 nahTest = m1t.zistiNajpocetnejsi(spn)
+		 nahTest = m11t.zistiNajpocetnejsi(spn)
 			celkBod = 0
 			QuestionIndex = 1
-			richTextBox1.Text = m1t.citajOt(QuestionIndex, nahTest)
+			richTextBox1.Text = m11t.citajOt(QuestionIndex, nahTest)
 			If QuestionIndex < 16 Then
 				pictureBox2.ImageLocation = Application.StartupPath + "/data/znackyobr/nopicture.png"
 				pictureBox2.Load()
