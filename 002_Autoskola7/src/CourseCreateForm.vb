@@ -5,7 +5,7 @@ Public Partial Class CourseCreateForm
 	''' </summary>
 	Dim te As Integer = 1
 	Dim ot As Integer = 1
-	Dim abc As New Module1()
+	Dim moj As New Module1()
 	
 	''' <summary>
 	''' Entries have the form "t&lt;test&gt;o&lt;question&gt; " with a trailing space, and
@@ -21,13 +21,13 @@ Public Partial Class CourseCreateForm
 		Me.InitializeComponent()
 		
 		'tu zaklad vytvorim kurz
-		For i As Integer = 1 To (36) Step 1
+		For i As Integer = 1 To 36
 			' Items must stay numeric text, because the handlers parse them back with
 			' Integer.Parse.
 			Me.comboBox1.Items.Add(i.ToString())
 		Next
 		
-		For i As Integer = 1 To (27) Step 1
+		For i As Integer = 1 To 27
 			Me.comboBox2.Items.Add(i.ToString())
 		Next
 		' Each assignment raises SelectedIndexChanged, so the handlers run here with te and ot
@@ -36,10 +36,10 @@ Public Partial Class CourseCreateForm
 		Me.comboBox2.SelectedIndex = 0
 		
 		If (ot < 16) Then
-			pictureBox1.ImageLocation = (Application.StartupPath() & "/data/znackyobr/nopicture.png")
+			pictureBox1.ImageLocation = Application.StartupPath() & "/data/znackyobr/nopicture.png"
 			pictureBox1.Load()
-			Me.richTextBox1.Text = (abc.citajOt(ot, te))
-			Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & (abc.citajOd(ot, te)).ToString().ToUpper() & ")"
+			Me.richTextBox1.Text = moj.citajOt(ot, te)
+			Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & moj.citajOd(ot, te).ToString().ToUpper() & ")"
 		End If
 	End Sub
 	
@@ -56,19 +56,19 @@ Public Partial Class CourseCreateForm
 			' box keeps its earlier content because Load runs before the text is set.
 			te = Integer.Parse(Me.comboBox1.Text)
 			If (ot < 16) Then
-				pictureBox1.ImageLocation = (Application.StartupPath() & "/data/znackyobr/nopicture.png")
+				pictureBox1.ImageLocation = Application.StartupPath() & "/data/znackyobr/nopicture.png"
 				pictureBox1.Load()
-				Me.richTextBox1.Text = (abc.citajOt(ot, te))
-				Me.richTextBox1.Text = Me.richTextBox1.Text & " Odpoveď: " & (abc.citajOd(ot, te)).ToString().ToUpper() & ")"
+				Me.richTextBox1.Text = moj.citajOt(ot, te)
+				Me.richTextBox1.Text = Me.richTextBox1.Text & " Odpoveď: " & moj.citajOd(ot, te).ToString().ToUpper() & ")"
 			End If
 			' The two conditions split the range with no gap: questions 1 to 15 get the
 			' placeholder image, 16 and up get a numbered picture.
 			If (ot > 15) Then
 				' For test 3, question 20 this loads data/znackyobr/t3o20.jpg.
-				pictureBox1.ImageLocation = (Application.StartupPath() & "/data/znackyobr/t" & te & "o" & ot & ".jpg")
+				pictureBox1.ImageLocation = Application.StartupPath() & "/data/znackyobr/t" & te & "o" & ot & ".jpg"
 				pictureBox1.Load()
-				Me.richTextBox1.Text = (abc.citajOt(ot, te))
-				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & (abc.citajOd(ot, te)).ToString().ToUpper() & ")"
+				Me.richTextBox1.Text = moj.citajOt(ot, te)
+				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & moj.citajOd(ot, te).ToString().ToUpper() & ")"
 			End If
 		Catch ex As Exception
 			MsgBox(ex.Message)
@@ -79,16 +79,16 @@ Public Partial Class CourseCreateForm
 		Try
 			ot = Integer.Parse(comboBox2.Text)
 			If (ot < 16) Then
-				pictureBox1.ImageLocation = (Application.StartupPath() & "/data/znackyobr/nopicture.png")
+				pictureBox1.ImageLocation = Application.StartupPath() & "/data/znackyobr/nopicture.png"
 				pictureBox1.Load()
-				Me.richTextBox1.Text = (abc.citajOt(ot, te))
-				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & (abc.citajOd(ot, te)).ToString().ToUpper() & ")"
+				Me.richTextBox1.Text = moj.citajOt(ot, te)
+				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & moj.citajOd(ot, te).ToString().ToUpper() & ")"
 			End If
 			If (ot > 15) Then
-				pictureBox1.ImageLocation = (Application.StartupPath() & "/data/znackyobr/t" & te & "o" & ot & ".jpg")
+				pictureBox1.ImageLocation = Application.StartupPath() & "/data/znackyobr/t" & te & "o" & ot & ".jpg"
 				pictureBox1.Load()
-				Me.richTextBox1.Text = (abc.citajOt(ot, te))
-				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & (abc.citajOd(ot, te)).ToString().ToUpper() & ")"
+				Me.richTextBox1.Text = moj.citajOt(ot, te)
+				Me.richTextBox1.Text = Me.richTextBox1.Text & " Answer: " & moj.citajOd(ot, te).ToString().ToUpper() & ")"
 			End If
 		Catch ex As Exception
 			MsgBox(ex.Message)
@@ -109,8 +109,6 @@ Public Partial Class CourseCreateForm
 	
 	Sub Button3Click(sender As Object, e As EventArgs)
 		Try
-			Dim a9 As New Module1()
-			
 			If (pridane.Count = 0) Then
 				MsgBox("There is no question added to course. Add some question.")
 			Else
@@ -126,19 +124,19 @@ Public Partial Class CourseCreateForm
 						' The pattern is tested on the untrimmed text, so leading or trailing
 						' spaces fail here even though the other checks trim.
 						If Not (System.Text.RegularExpressions.Regex.IsMatch(Me.textBox1.Text, "^[A-Za-z0-9]+$")) Then
-							a9.showMessage("Nickname can be only characters A-Z a-z 0-9")
+							moj.showMessage("Nickname can be only characters A-Z a-z 0-9")
 							Me.textBox1.Text = ""
 						Else
-							Dim obsahpre2 As String = ""
+							Dim pridaneOtazky As String = ""
 							' Each entry already ends in a space, so the result looks like
 							' "t1o1  t3o20  ".
 							For Each moja As Object In pridane
-								obsahpre2 = obsahpre2 & moja & " "
+								pridaneOtazky = pridaneOtazky & moja & " "
 							Next
 							' Saved with the readKtojeprihl value, the same value
 							' CourseListForm passes to citajKurzy when listing.
-							a9.pridajKurzy(Me.textBox1.Text.Trim(), obsahpre2, a9.readKtojeprihl())
-							a9.showMessage("I saved selected course with questions.")
+							moj.pridajKurzy(Me.textBox1.Text.Trim(), pridaneOtazky, moj.readKtojeprihl())
+							moj.showMessage("I saved selected course with questions.")
 							Me.Close()
 						End If
 					End If

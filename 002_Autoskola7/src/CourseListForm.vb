@@ -14,9 +14,9 @@ Public Partial Class CourseListForm
         ' The Me.InitializeComponent call is required for Windows Forms designer support.
         Try
             Me.InitializeComponent()
-            Dim anka = New Module1()
-            Dim ktojeprihl As String = anka.readKtojeprihl()
-            Dim textik As String = anka.citajKurzy(ktojeprihl)
+            Dim moj = New Module1()
+            Dim ktojeprihl As String = moj.readKtojeprihl()
+            Dim textik As String = moj.citajKurzy(ktojeprihl)
             If (textik.Trim() = "") Then
                 MsgBox("Nemáte vytvorené žiadne kurzy. Najskôr prosím nejaký vytvorte!")
             End If
@@ -69,14 +69,14 @@ Public Partial Class CourseListForm
             If (listBox1.SelectedItem.Trim() = "") Then
                 MsgBox("There are no courses to delete. First you must create som courses.")
             Else
-                Dim anka = New Module1()
-                anka.zmazVybranyKurz(listBox1.SelectedItem.ToString().Trim())
+                Dim moj = New Module1()
+                moj.zmazVybranyKurz(listBox1.SelectedItem.ToString().Trim())
                 MsgBox("We tried to delete selected course. Please see courses list.")
                 ' The list is rebuilt from citajKurzy instead of removing one item, so it
                 ' shows what remains after the delete attempt.
                 Me.listBox1.Items.Clear()
-                Dim ktojeprihl As String = anka.readKtojeprihl()
-                Dim textik As String = anka.citajKurzy(ktojeprihl)
+                Dim ktojeprihl As String = moj.readKtojeprihl()
+                Dim textik As String = moj.citajKurzy(ktojeprihl)
                 If (textik.Trim() = "") Then
                     MsgBox("You do not have created courses. First create some course!")
                 End If
