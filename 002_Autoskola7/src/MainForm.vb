@@ -1,7 +1,6 @@
 Imports System.Security
 Imports System.IO
 Imports Microsoft.VisualBasic
-'End Imports
 
 ''' <summary>
 ''' Description of MainForm.
@@ -18,7 +17,7 @@ Public Partial Class MainForm
         	    
         Try
         	Dim ktojeprihl As String
-        	Dim nevedelexistuje As String
+        	Dim cesta As String
         	
         	Dim moj As New Module1
             moj.ScreenResolution()
@@ -27,9 +26,8 @@ Public Partial Class MainForm
             ktojeprihl = moj.readKtojeprihl()
             
             ' if the user already knows something, we will consolidate it:
-            nevedelexistuje = ""
-            nevedelexistuje = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "nevedel" + ktojeprihl + ".txt")
-            If (File.Exists(nevedelexistuje)) Then
+            cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "nevedel" + ktojeprihl + ".txt")
+            If (File.Exists(cesta)) Then
             	Dim staryobsah As String = moj.citajNevedel(ktojeprihl)
             	Dim novyobsah As String = moj.konsolidujOtazky(staryobsah)
             	moj.prepisNevedene(novyobsah, ktojeprihl)
@@ -68,7 +66,7 @@ Public Partial Class MainForm
                 If Integer.Parse(novaverzia) <> verzia Then
                 	MsgBox("There is available newer edition of the program. Update automatically clicking to About program -> Update...")
                 End If
-                webBrowser1.Navigate(zoServera.ToString() + "/reklama.php")
+                webBrowser1.Navigate(zoServera + "/reklama.php")
             Else
                 MsgBox("Server on the internet is inaccessible. Try again later or contact support@quizserver.example")
             End If
@@ -300,40 +298,39 @@ Public Partial Class MainForm
     End Sub
     
     Sub ZmazaťZapamätanéÚdajeUžívateľaToolStripMenuItemClick(sender As Object, e As EventArgs)
-    	Dim sConfigFolder As String
+    	Dim cesta As String
 		Dim jmenaKurzov() As String
 		Dim jmenoKurzu As String
 		Dim moj as New Module1
 		Dim vstupnyobsah As String = ""
 			   
 		' delete file knihajazd
-		sConfigFolder = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kj" + moj.readKtojeprihl() + ".txt")
-	    If (File.Exists(sConfigFolder)) Then
-	        My.Computer.FileSystem.DeleteFile(sConfigFolder)
+		cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kj" + moj.readKtojeprihl() + ".txt")
+	    If (File.Exists(cesta)) Then
+	        My.Computer.FileSystem.DeleteFile(cesta)
 	    End If
 		
 		' delete file noidea
-	    sConfigFolder = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "nevedel" + moj.readKtojeprihl() + ".txt")
-	    If (File.Exists(sConfigFolder)) Then
-	        My.Computer.FileSystem.DeleteFile(sConfigFolder)
+	    cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "nevedel" + moj.readKtojeprihl() + ".txt")
+	    If (File.Exists(cesta)) Then
+	        My.Computer.FileSystem.DeleteFile(cesta)
 	    End If
 	    
 	    ' delete files of courses of user
-	    vstupnyobsah = ""
 	    vstupnyobsah = moj.citajKurzy(moj.readKtojeprihl())
 	    
 		jmenaKurzov = vstupnyobsah.Split(" "c)
 		For Each jmenoKurzu In jmenaKurzov
-	    	sConfigFolder = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kurz" + jmenoKurzu + ".txt")
-	    	If (File.Exists(sConfigFolder)) Then
-	        	My.Computer.FileSystem.DeleteFile(sConfigFolder)
+	    	cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kurz" + jmenoKurzu + ".txt")
+	    	If (File.Exists(cesta)) Then
+	        	My.Computer.FileSystem.DeleteFile(cesta)
 	    	End If
 		Next
 		
 		' delete basic file kurzy
-	 	sConfigFolder = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kurzy" + moj.readKtojeprihl() + ".txt")
-	    If (File.Exists(sConfigFolder)) Then
-	        My.Computer.FileSystem.DeleteFile(sConfigFolder)
+	 	cesta = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "kurzy" + moj.readKtojeprihl() + ".txt")
+	    If (File.Exists(cesta)) Then
+	        My.Computer.FileSystem.DeleteFile(cesta)
 	    End If
 	    
 		MsgBox("Try run of remebered files.")
@@ -354,8 +351,8 @@ Public Partial Class MainForm
 	Sub AktualizujNaNajnovšiuVerziuZInternetuToolStripMenuItemClick(sender As Object, e As EventArgs)
 		Dim filePath = My.Application.Info.DirectoryPath
 		' you have to put there as a name of executable file without quotes such as filePath
-		Dim [nothing] = "none"
-		Process.Start( filePath + "/aktualizujautoskola.exe" , [nothing] )
+		Dim argument = "none"
+		Process.Start( filePath + "/aktualizujautoskola.exe" , argument )
 	End Sub
 	
     #End Region
