@@ -13,7 +13,7 @@ Module Program
 
             Dim version As String = readRemote(server & "verzia.txt")
 
-            Console.WriteLine("There is the newest version on the server " & version.ToString())
+            Console.WriteLine("There is the newest version on the server " & version)
             verzia += 1
             Dim subor As String = "aktualizujautoskola" + verzia.ToString + ".exe"
             Dim url As String = Nothing

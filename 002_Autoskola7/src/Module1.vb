@@ -461,7 +461,7 @@ Public Class Module1
             Dim kurz As String
             Dim obsah As String
             Dim rozdeleneKurzy() As String
-            kurz = citajKurzy(readKtojeprihl()).ToString.Trim()
+            kurz = citajKurzy(readKtojeprihl()).Trim()
             rozdeleneKurzy = kurz.Split(New Char() {" "c})
             Dim list As ArrayList = New ArrayList(rozdeleneKurzy)
             list.Remove(menoKurzu)
@@ -513,10 +513,8 @@ Public Class Module1
 
 
     Public Function najdeneCiNie(cohladam As String, kdehladam As String) As Boolean
-        Dim kdehladam2 As String = kdehladam
-        Dim vzor As String = cohladam
-        Dim r As Regex = New Regex(vzor)
-        For Each m As Match In r.Matches(kdehladam2)
+        Dim r As Regex = New Regex(cohladam)
+        For Each m As Match In r.Matches(kdehladam)
             Return True
         Next
         Return False
